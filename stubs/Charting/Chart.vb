@@ -59,8 +59,12 @@ End Class
 Public Class Chart
     Inherits Control
     Public ChartAreas As New List(Of ChartArea), Legends As New List(Of Legend)
-    Public BorderColor As Color
+    Public BorderColor As Color = Color.Black
     Private ReadOnly _series As New List(Of Series)
+
+    Public Sub New()
+        BackColor = Color.White
+    End Sub
 
     ' The series are changed through this property, so reading it repaints the chart.
     Public ReadOnly Property Series As List(Of Series)
